@@ -6,7 +6,7 @@ Imports System.Reflection
 ' readings file and answers the dialogs that it opens.
 Public Class Form1Tests
 	Implements IDisposable
-	Private ReadOnly Form As New VOAC7520.Form1
+	Private ReadOnly Window As New VOAC7520.Form1
 	Private ReadOnly ReadingsFile As String = Path.GetTempFileName()
 	Private ReadOnly Answered As New List(Of String)
 	Private ReadOnly Seen As New List(Of Form)
@@ -15,14 +15,14 @@ Public Class Form1Tests
 	Public Sub New()
 		File.WriteAllLines(ReadingsFile, {"+1.0234E+00", "-2.5000E-01", "+3.3000E+00"})
 		Environment.SetEnvironmentVariable("VOAC7520_READINGS", ReadingsFile)
-		Form.Show()
+		Window.Show()
 	End Sub
 
 	Public Sub Dispose() Implements IDisposable.Dispose
 		Clock.Dispose()
-		Form.Dispose()
+		Window.Dispose()
 		File.Delete(ReadingsFile)
-		If Form.CommonDialog1Save.FileName <> "" Then File.Delete(Form.CommonDialog1Save.FileName)
+		If Window.CommonDialog1Save.FileName <> "" Then File.Delete(Window.CommonDialog1Save.FileName)
 	End Sub
 
 	' Presses the named buttons in turn on the dialogs that open from now on and records each
@@ -32,7 +32,7 @@ Public Class Form1Tests
 		AddHandler Clock.Tick, Sub()
 			Dim Dialog As Form = Nothing
 			For Each Open As Form In Application.OpenForms
-				If Open IsNot Form AndAlso Open.Visible AndAlso Not Seen.Contains(Open) Then Dialog = Open
+				If Open IsNot Window AndAlso Open.Visible AndAlso Not Seen.Contains(Open) Then Dialog = Open
 			Next
 			If Dialog Is Nothing Then Exit Sub
 			Seen.Add(Dialog)
@@ -62,106 +62,106 @@ Public Class Form1Tests
 	End Sub
 
 	Private Sub StartMeasuring()
-		Form.ButtonGpInit.PerformClick()
-		Form.ButtonStart.PerformClick()
+		Window.ButtonGpInit.PerformClick()
+		Window.ButtonStart.PerformClick()
 	End Sub
 
 	<Fact> Public Sub OpensWithTheAddressesAndOnlyGpibInitEnabled()
-		Assert.Equal("1", Form.TextMyGpAddress.Text)
-		Assert.Equal("9", Form.Text7520GpAddress.Text)
-		Assert.True(Form.OptionDCV.Checked And Form.OptionCsvOn.Checked And Form.ButtonGpInit.Enabled)
-		Assert.False(Form.ButtonSelfTest.Enabled Or Form.ButtonStart.Enabled Or Form.ButtonStop.Enabled)
+		Assert.Equal("1", Window.TextMyGpAddress.Text)
+		Assert.Equal("9", Window.Text7520GpAddress.Text)
+		Assert.True(Window.OptionDCV.Checked And Window.OptionCsvOn.Checked And Window.ButtonGpInit.Enabled)
+		Assert.False(Window.ButtonSelfTest.Enabled Or Window.ButtonStart.Enabled Or Window.ButtonStop.Enabled)
 	End Sub
 
 	<Fact> Public Sub GpibInitEnablesSelfTestAndStart()
-		Form.ButtonGpInit.PerformClick()
-		Assert.Equal("GPIB初期化正常終了", Form.TextStatus.Text)
-		Assert.True(Form.ButtonSelfTest.Enabled And Form.ButtonStart.Enabled)
-		Assert.False(Form.ButtonGpInit.Enabled)
+		Window.ButtonGpInit.PerformClick()
+		Assert.Equal("GPIB初期化正常終了", Window.TextStatus.Text)
+		Assert.True(Window.ButtonSelfTest.Enabled And Window.ButtonStart.Enabled)
+		Assert.False(Window.ButtonGpInit.Enabled)
 	End Sub
 
 	<Fact> Public Sub GpibInitAtAnAddressWithNoMeterShowsTheGpclrError()
-		Form.Text7520GpAddress.Text = "5"
-		Form.ButtonGpInit.PerformClick()
-		Assert.StartsWith("gpclr()ｴﾗｰ : ", Form.TextStatus.Text)
-		Assert.False(Form.ButtonSelfTest.Enabled Or Form.ButtonStart.Enabled)
+		Window.Text7520GpAddress.Text = "5"
+		Window.ButtonGpInit.PerformClick()
+		Assert.StartsWith("gpclr()ｴﾗｰ : ", Window.TextStatus.Text)
+		Assert.False(Window.ButtonSelfTest.Enabled Or Window.ButtonStart.Enabled)
 	End Sub
 
 	<Theory, InlineData(True, "SELF TEST結果 = 【 正常 】です。"), InlineData(False, "SELF TEST結果 = 【 異常 】です。")>
 	Public Sub SelfTestShowsTheMetersVerdict(ByVal HasReadings As Boolean, ByVal Verdict As String)
 		If Not HasReadings Then File.WriteAllText(ReadingsFile, "")
-		Form.ButtonGpInit.PerformClick()
+		Window.ButtonGpInit.PerformClick()
 		Answer("OK")
-		Form.ButtonSelfTest.PerformClick()
+		Window.ButtonSelfTest.PerformClick()
 		Assert.Equal({Verdict}, Answered)
 	End Sub
 
 	<Fact> Public Sub StartReadsTheChosenFunctionBack()
-		Form.OptionACV.Checked = True
+		Window.OptionACV.Checked = True
 		StartMeasuring()
-		Assert.Equal("ACV", Form.TextFactor.Text)
-		Assert.True(Form.Timer1.Enabled And Form.ButtonStop.Enabled)
-		Assert.False(Form.ButtonStart.Enabled)
+		Assert.Equal("ACV", Window.TextFactor.Text)
+		Assert.True(Window.Timer1.Enabled And Window.ButtonStop.Enabled)
+		Assert.False(Window.ButtonStart.Enabled)
 	End Sub
 
 	<Fact> Public Sub MeasuringShowsAndCountsEachReading()
 		StartMeasuring()
-		WaitFor(Function() Form.SampCount = 2)
-		Assert.Equal("-2.5000E-01", Form.TextValue.Text)
-		Assert.Equal("データ取込み回数：2", Form.TextStatus.Text)
+		WaitFor(Function() Window.SampCount = 2)
+		Assert.Equal("-2.5000E-01", Window.TextValue.Text)
+		Assert.Equal("データ取込み回数：2", Window.TextStatus.Text)
 	End Sub
 
 	<Fact> Public Sub WithCsvOffReadingsAreShownButNotCountedAndStopAsksNothing()
-		Form.OptionCsvOff.Checked = True
+		Window.OptionCsvOff.Checked = True
 		StartMeasuring()
-		WaitFor(Function() Form.TextValue.Text = "-2.5000E-01")
-		Assert.Equal(0, Form.SampCount)
+		WaitFor(Function() Window.TextValue.Text = "-2.5000E-01")
+		Assert.Equal(0, Window.SampCount)
 		Answer()
-		Form.ButtonStop.PerformClick()
+		Window.ButtonStop.PerformClick()
 		Assert.Empty(Answered)
 	End Sub
 
 	<Fact> Public Sub AReadWithNoReplyStopsTheTimer()
 		File.WriteAllText(ReadingsFile, "")
 		StartMeasuring()
-		WaitFor(Function() Not Form.Timer1.Enabled)
-		Assert.False(Form.Timer1.Enabled)
-		Assert.StartsWith("gpred()ｴﾗｰ : ", Form.TextStatus.Text)
+		WaitFor(Function() Not Window.Timer1.Enabled)
+		Assert.False(Window.Timer1.Enabled)
+		Assert.StartsWith("gpred()ｴﾗｰ : ", Window.TextStatus.Text)
 	End Sub
 
 	<Fact> Public Sub StopAnsweredYesSavesTheReadingsAsCsv()
 		StartMeasuring()
-		WaitFor(Function() Form.SampCount = 4)
+		WaitFor(Function() Window.SampCount = 4)
 		Answer("Yes", "Save")
-		Form.ButtonStop.PerformClick()
-		Assert.Equal({"取込み回数,測定データ", "1,1.0234", "2,-0.25", "3,3.3", "4,1.0234"}, File.ReadAllLines(Form.CommonDialog1Save.FileName))
-		Assert.True(Form.ButtonStart.Enabled)
+		Window.ButtonStop.PerformClick()
+		Assert.Equal({"取込み回数,測定データ", "1,1.0234", "2,-0.25", "3,3.3", "4,1.0234"}, File.ReadAllLines(Window.CommonDialog1Save.FileName))
+		Assert.True(Window.ButtonStart.Enabled)
 	End Sub
 
 	<Fact> Public Sub StopAnsweredNoOpensNoSaveDialog()
 		StartMeasuring()
 		Answer("No")
-		Form.ButtonStop.PerformClick()
+		Window.ButtonStop.PerformClick()
 		Assert.Equal(1, Answered.Count)
-		Assert.Equal("", Form.CommonDialog1Save.FileName)
+		Assert.Equal("", Window.CommonDialog1Save.FileName)
 	End Sub
 
 	<Fact> Public Sub AtOneThousandReadingsItStopsAndSavesThemAll()
 		StartMeasuring()
-		Form.Timer1.Interval = 1
+		Window.Timer1.Interval = 1
 		Answer("OK", "Yes", "Save")
-		WaitFor(Function() Form.ButtonStart.Enabled)
+		WaitFor(Function() Window.ButtonStart.Enabled)
 		Assert.Equal("データ計測MAXです。", Answered(0))
-		Assert.False(Form.Timer1.Enabled)
-		Dim Lines As String() = File.ReadAllLines(Form.CommonDialog1Save.FileName)
+		Assert.False(Window.Timer1.Enabled)
+		Dim Lines As String() = File.ReadAllLines(Window.CommonDialog1Save.FileName)
 		Assert.Equal(1001, Lines.Length)
 		Assert.Equal("1000,1.0234", Lines(1000))
 	End Sub
 
 	<Fact> Public Sub ExitStopsTheTimerAndClosesTheWindow()
 		StartMeasuring()
-		Form.Cancel.PerformClick()
-		Assert.False(Form.Timer1.Enabled)
-		Assert.True(Form.IsDisposed)
+		Window.Cancel.PerformClick()
+		Assert.False(Window.Timer1.Enabled)
+		Assert.True(Window.IsDisposed)
 	End Sub
 End Class
