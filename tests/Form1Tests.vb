@@ -26,7 +26,8 @@ Public Class Form1Tests
 	End Sub
 
 	' Presses the named buttons in turn on the dialogs that open from now on and records each
-	' dialog's message (its caption where it has none); a dialog past the last name is closed.
+	' dialog's message (Mono's message box keeps it in msgbox_text; other dialogs give their caption);
+	' a dialog past the last name is closed, so none can hang a test.
 	Private Sub Answer(ParamArray Buttons As String())
 		Dim Queue As New Queue(Of String)(Buttons)
 		AddHandler Clock.Tick, Sub()
