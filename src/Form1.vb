@@ -209,9 +209,8 @@ Friend Class Form1
 		Timer1.Enabled = False
 		ButtonStart.Enabled = True
 		ButtonStop.Enabled = False
-		Dim switchVar As Boolean = True
 		' Same Select Case True test: the prompt appears only when OptionCsvOn is checked.
-		Select Case switchVar
+		Select Case True
 			Case OptionCsvOn.Checked
 				Message = MsgBox("データ測定を終了しました。" & vbCrLf & "測定データをCSV形式で保存しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
 				If Message = MsgBoxResult.Yes Then
@@ -278,8 +277,7 @@ Friend Class Form1
 				Exit Sub
 			End If
 			TextValue.Text = RxBuf
-			Dim switchVar2 As Boolean = True
-			Select Case switchVar2
+			Select Case True
 				' Select Case True runs this branch only when OptionCsvOn is checked; with CSV off
 				' the value is only displayed and SampCount never grows, so the 1000 limit is
 				' never reached.
