@@ -27,7 +27,7 @@ Friend Class Form1
 		If CommonDialog1Save.ShowDialog() <> DialogResult.OK Then
 			Exit Sub
 		End If
-		FilePath = CommonDialog1Save.FileName()
+		FilePath = CommonDialog1Save.FileName
 		' Output mode replaces an existing file; OverwritePrompt asks first.
 		FileOpen(1, FilePath, OpenMode.Output, OpenAccess.Write, OpenShare.Default)
 		'ファイルへの書込
@@ -39,7 +39,7 @@ Friend Class Form1
 			FileBuf = CStr(i + 1) & "," & CStr(RxData(i))
 			PrintLine(1, FileBuf)
 		Next i
-		FileClose((1))
+		FileClose(1)
 	End Sub
 	Private Sub ButtonGpInit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ButtonGpInit.Click
 		TextStatus.Refresh()
